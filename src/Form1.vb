@@ -9,9 +9,10 @@ Public Class Form1
     End Sub
 
     Private Sub 색상설정ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 색상설정ToolStripMenuItem.Click
-        ColorDialog1.ShowDialog()
-        ' Cancel leaves the dialog's last colour, so the brush keeps its colour.
-        brush = New SolidBrush(ColorDialog1.Color)
+        ' On Cancel the brush keeps its colour: Mono's dialog changes its Color even then.
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            brush = New SolidBrush(ColorDialog1.Color)
+        End If
     End Sub
 
     Private Sub 화면초기화ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 화면초기화ToolStripMenuItem.Click
