@@ -11,6 +11,7 @@ Public Class Form1
     Private Sub 색상설정ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 색상설정ToolStripMenuItem.Click
         ' On Cancel the brush keeps its colour: Mono's dialog changes its Color even then.
         If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            brush.Dispose()
             brush = New SolidBrush(ColorDialog1.Color)
         End If
     End Sub
@@ -34,6 +35,7 @@ Public Class Form1
             Dim whiteBrush As SolidBrush = New SolidBrush(Me.BackColor)
             rect = New Rectangle(e.X, e.Y, 15, 15)
             graphic.FillEllipse(whiteBrush, rect)
+            whiteBrush.Dispose()
         End If
         ' Keeps MouseMove painting until MouseUp clears it.
         check = True
@@ -55,6 +57,7 @@ Public Class Form1
                 Dim whiteBrush As SolidBrush = New SolidBrush(Me.BackColor)
                 rect = New Rectangle(e.X, e.Y, 15, 15)
                 graphic.FillEllipse(whiteBrush, rect)
+                whiteBrush.Dispose()
             End If
         End If
     End Sub
