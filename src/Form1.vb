@@ -32,10 +32,10 @@ Public Class Form1
             graphic.FillEllipse(brush, rect)
             '흰색
         Else
-            Dim whiteBrush As SolidBrush = New SolidBrush(Me.BackColor)
+            Dim backColorBrush As SolidBrush = New SolidBrush(Me.BackColor)
             rect = New Rectangle(e.X, e.Y, 15, 15)
-            graphic.FillEllipse(whiteBrush, rect)
-            whiteBrush.Dispose()
+            graphic.FillEllipse(backColorBrush, rect)
+            backColorBrush.Dispose()
         End If
         ' Keeps MouseMove painting until MouseUp clears it.
         check = True
@@ -54,10 +54,10 @@ Public Class Form1
                 graphic.FillEllipse(brush, rect)
                 '흰색
             Else
-                Dim whiteBrush As SolidBrush = New SolidBrush(Me.BackColor)
+                Dim backColorBrush As SolidBrush = New SolidBrush(Me.BackColor)
                 rect = New Rectangle(e.X, e.Y, 15, 15)
-                graphic.FillEllipse(whiteBrush, rect)
-                whiteBrush.Dispose()
+                graphic.FillEllipse(backColorBrush, rect)
+                backColorBrush.Dispose()
             End If
         End If
     End Sub
