@@ -38,16 +38,16 @@ Public Class Form1
             backColorBrush.Dispose()
         End If
         ' Keeps MouseMove painting until MouseUp clears it.
-        check = True
+        painting = True
 
     End Sub
 
     Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
-        check = False
+        painting = False
     End Sub
 
     Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
-        If check = True Then
+        If painting = True Then
             '검은색
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 rect = New Rectangle(e.X, e.Y, 15, 15)

@@ -5,5 +5,5 @@ Module Module1
     ''' </summary>
     Public graphic As Graphics = Form1.CreateGraphics()
     Public brush As SolidBrush = New SolidBrush(Color.Black)
-    Public check As Boolean = False
+    Public painting As Boolean = False
 End Module
